@@ -43,6 +43,7 @@ Public Class TestEs01
         IO.File.Delete(File)
         Schermo.SalvaPDFToolStripMenuItem.PerformClick()
         Dim Pdf As String = IO.File.ReadAllText(File, Text.Encoding.GetEncoding(28591))
+        IO.File.Delete(File)
         Dim Righe As New List(Of String)
         For Each Riga As Match In Regex.Matches(Pdf, "\(((?:\\.|[^\\)])*)\) Tj")
             Righe.Add(Regex.Unescape(Riga.Groups(1).Value))
