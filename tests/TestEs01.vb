@@ -39,16 +39,7 @@ Public Class TestEs01
         Rispondi(Schermo.TextBoxNumero, Schermo.NumeroEsatto.ToString)
         Dim Risolto As String = Schermo.LabelConsegna.Text
 
-        Dim File As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "In aula.pdf")
-        IO.File.Delete(File)
-        Schermo.SalvaPDFToolStripMenuItem.PerformClick()
-        Dim Pdf As String = IO.File.ReadAllText(File, Text.Encoding.GetEncoding(28591))
-        IO.File.Delete(File)
-        Dim Righe As New List(Of String)
-        For Each Riga As Match In Regex.Matches(Pdf, "\(((?:\\.|[^\\)])*)\) Tj")
-            Righe.Add(Regex.Unescape(Riga.Groups(1).Value))
-        Next
-        Dim Testo As String = Compatta(String.Join(" ", Righe))
+        Dim Testo As String = SalvaPdf(Schermo, "In aula.pdf")
 
         Assert.StartsWith(Today.ToShortDateString & " In aula Esatti: 1 Errati: 1 ", Testo)
         Assert.Contains(Compatta(Risolto) & " Errori: " & Sbagliato & " Tempo: ", Testo)
@@ -91,6 +82,43 @@ Public Class TestEs01
             Schermo.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub MaiuscoloECorsivoSeguonoLImpostazione()
+        Dim Schermo As in_aula.FormEs01 = in_aula.My.MyProject.Forms.FormEs01
+        Try
+            ' 1, maiuscolo: the title and the solved question are written in upper case.
+            in_aula.My.Settings.MinuscoloMaiuscoloCorsivo = 1
+            Apri(Function(m) m.ButtonEs01, Schermo.LabelConsegna)
+            Rispondi(Schermo.TextBoxNumero, Schermo.NumeroEsatto.ToString)
+            Dim Risolto As String = Compatta(Schermo.LabelConsegna.Text.ToUpper)
+            Assert.StartsWith(Today.ToShortDateString & " IN AULA Esatti: 1 Errati: 0 " & Risolto & " Tempo: ", SalvaPdf(Schermo, "IN AULA.pdf"))
+            Schermo.mnuEsci.PerformClick()
+
+            ' 2, corsivo: the question is set in italics.
+            in_aula.My.Settings.MinuscoloMaiuscoloCorsivo = 2
+            Schermo = in_aula.My.MyProject.Forms.FormEs01
+            Apri(Function(m) m.ButtonEs01, Schermo.LabelConsegna)
+            Assert.True(Schermo.LabelConsegna.Font.Italic)
+            Schermo.mnuEsci.PerformClick()
+        Finally
+            in_aula.My.Settings.MinuscoloMaiuscoloCorsivo = 0
+        End Try
+    End Sub
+
+    ''' <summary>Clicks "Salva PDF" and gives back the text of the file it wrote, which is removed.</summary>
+    Private Function SalvaPdf(ByVal Schermo As in_aula.FormEs01, ByVal Nome As String) As String
+        Dim File As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), Nome)
+        IO.File.Delete(File)
+        Schermo.SalvaPDFToolStripMenuItem.PerformClick()
+        Dim Pdf As String = IO.File.ReadAllText(File, Text.Encoding.GetEncoding(28591))
+        IO.File.Delete(File)
+        Dim Righe As New List(Of String)
+        For Each Riga As Match In Regex.Matches(Pdf, "\(((?:\\.|[^\\)])*)\) Tj")
+            Righe.Add(Regex.Unescape(Riga.Groups(1).Value))
+        Next
+        Return Compatta(String.Join(" ", Righe))
+    End Function
 
     Private Function Compatta(ByVal Testo As String) As String
         Return Regex.Replace(Testo, "\s+", " ")
