@@ -113,6 +113,12 @@ Public Class FormEs01
         ' quote and seconds before the apostrophe.
         ArchivioPerStampa(QuantiEserciziCompletati, 2) = (Tempo \ 60).ToString & """" & (Tempo Mod 60).ToString & "'"
         QuantiEserciziCompletati += 1
+        ' Rows are copied in order into a larger archive once the last one is taken.
+        If QuantiEserciziCompletati > UBound(ArchivioPerStampa) Then
+            Dim Archivio(QuantiEserciziCompletati + 100, 2) As String
+            Array.Copy(ArchivioPerStampa, Archivio, ArchivioPerStampa.Length)
+            ArchivioPerStampa = Archivio
+        End If
         PulsanteAvanti.Focus()
     End Sub
 
@@ -179,9 +185,12 @@ Public Class FormEs01
                 clsOO_Testo.ScriviTesto("", 0)
             Next
         Catch ex As Exception
+            ' A failed document is closed unsaved, and the user is told.
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Azione annullata")
+            If SePdf Then clsOO_Testo.ChiudiDocumento()
+            Exit Sub
         End Try
 
-        ' This runs even if writing failed inside the Try block.
         If SePdf Then
             clsOO_Testo.SalvaPDF()
             clsOO_Testo.ChiudiDocumento()
@@ -222,6 +231,8 @@ Public Class FormEs01
     Private Sub TextBoxNumero_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxNumero.KeyUp
         ' This check stops CInt from failing on an empty box. Only Enter submits an answer.
         If TextBoxNumero.Text.Trim() = "" Then Exit Sub
+        ' A pasted non-number, or an answer already accepted (the box is read-only), is not checked.
+        If Not IsNumeric(TextBoxNumero.Text) Or TextBoxNumero.ReadOnly Then Exit Sub
         If e.KeyCode <> Keys.Enter Then Exit Sub
         If CInt(TextBoxNumero.Text) = NumeroEsatto Then
             ' The timer stops before the time is archived, so later ticks cannot change the

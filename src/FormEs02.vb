@@ -3,7 +3,8 @@ Imports LibreriaMatematica
 
 Public Class FormEs02
     ''' <summary>
-    ''' Rows 0 to 100, one per completed exercise, indexed by QuantiEserciziCompletati. Column 0
+    ''' Rows 0 to 100 at first, one per completed exercise, indexed by QuantiEserciziCompletati;
+    ''' RispostaEsatta copies them into a larger archive when the last one is taken. Column 0
     ''' holds the question with its answer, column 1 the wrong answers typed so far, and column 2
     ''' the time taken.
     ''' </summary>
@@ -404,6 +405,11 @@ Public Class FormEs02
         ' and 15', with " after the minutes and ' after the seconds.
         ArchivioPerStampa(QuantiEserciziCompletati, 2) = (Tempo \ 60).ToString & """" & CType(Tempo Mod 60, String).ToString & "'"
         QuantiEserciziCompletati += 1
+        If QuantiEserciziCompletati > UBound(ArchivioPerStampa) Then
+            Dim Archivio(QuantiEserciziCompletati + 100, 2) As String
+            Array.Copy(ArchivioPerStampa, Archivio, ArchivioPerStampa.Length)
+            ArchivioPerStampa = Archivio
+        End If
         PulsanteAvanti.Focus()
     End Sub
     Public Sub RispostaErrata()
@@ -472,9 +478,12 @@ Public Class FormEs02
                 clsOO_Testo.ScriviTesto("", 0)
             Next
         Catch ex As Exception
+            ' A document that failed is closed without saving, and the user is told.
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Azione annullata")
+            If SePdf = True Then clsOO_Testo.ChiudiDocumento()
+            Exit Sub
         End Try
-        ' This runs after the Try even when a step inside it threw, because the exception is
-        ' swallowed. The hidden document is saved and then closed.
+        ' The hidden document is saved and then closed.
         If SePdf = True Then
             clsOO_Testo.SalvaPDF()
             clsOO_Testo.ChiudiDocumento()
@@ -511,9 +520,11 @@ Public Class FormEs02
     End Sub
     Private Sub TextBoxNumero_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxNumero.KeyUp
         If TextBoxNumero.Text.Trim = "" Then Exit Sub
+        ' Text pasted from the context menu passes the KeyPress filter, and a read-only box holds
+        ' an answer already accepted: neither is checked.
+        If IsNumeric(TextBoxNumero.Text) = False Or TextBoxNumero.ReadOnly = True Then Exit Sub
         If e.KeyCode = Keys.Return Then
-            ' The KeyPress filter and MaxLength 2 keep the text to at most two digits. The empty
-            ' check above keeps CInt from being given "".
+            ' The checks above keep CInt from being given "" or a non-number.
             If CInt(TextBoxNumero.Text) = NumeroEsatto Then
                 ' The timer stops before RispostaEsatta, so the archived time is the one at the
                 ' moment of the correct answer.

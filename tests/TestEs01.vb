@@ -22,6 +22,8 @@ Public Class TestEs01
 
         Casella.Text = ""
         Rispondi(Casella, Schermo.NumeroEsatto.ToString)
+        ' Enter again on the read-only box: the answer is not counted twice.
+        Rispondi(Casella, "")
         Assert.Equal(1, Conta.QuantiEsatti)
         Assert.True(Casella.ReadOnly)
         Assert.True(Schermo.PulsanteAvanti.Enabled)

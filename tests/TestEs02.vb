@@ -8,6 +8,7 @@ Public Class TestEs02
         Dim Esatto As Integer = CInt(Campo(GetType(in_aula.FormEs02), "NumeroEsatto").GetValue(Schermo))
 
         Rispondi(Schermo.TextBoxNumero, Esatto.ToString)
+        Rispondi(Schermo.TextBoxNumero, "")
         Assert.Equal(1, Schermo.CtrlEsattiErratiVerticale1.QuantiEsatti)
         Assert.True(Schermo.TextBoxNumero.ReadOnly)
         Assert.True(Schermo.PulsanteAvanti.Enabled)
