@@ -249,6 +249,7 @@ Public Class FormEs01
 
     Private Sub PulsanteConfermaNumero_MouseUp(sender As Object, e As MouseEventArgs)
         If TextBoxNumero.Text.Trim() = "" Then Exit Sub
+        If Not IsNumeric(TextBoxNumero.Text) Or TextBoxNumero.ReadOnly Then Exit Sub
         If CInt(TextBoxNumero.Text) = NumeroEsatto Then
             Timer1.Stop()
             ArchivioPerStampa(QuantiEserciziCompletati, 0) &= sender.text & " "

@@ -543,6 +543,7 @@ Public Class FormEs02
         If TextBoxNumero.Text.Trim = "" Then
             Exit Sub
         End If
+        If IsNumeric(TextBoxNumero.Text) = False Or TextBoxNumero.ReadOnly = True Then Exit Sub
         If CInt(TextBoxNumero.Text) = NumeroEsatto Then
             Timer1.Stop()
             ArchivioPerStampa(QuantiEserciziCompletati, 0) += sender.text & " "
