@@ -403,7 +403,7 @@ Public Class FormEs02
         ArchivioPerStampa(QuantiEserciziCompletati, 0) = LabelConsegna.Text
         ' Tempo counts seconds, so minutes come first, then seconds. For example, 75 becomes 1"
         ' and 15', with " after the minutes and ' after the seconds.
-        ArchivioPerStampa(QuantiEserciziCompletati, 2) = (Tempo \ 60).ToString & """" & CType(Tempo Mod 60, String).ToString & "'"
+        ArchivioPerStampa(QuantiEserciziCompletati, 2) = (Tempo \ 60).ToString & """" & (Tempo Mod 60).ToString & "'"
         QuantiEserciziCompletati += 1
         If QuantiEserciziCompletati > UBound(ArchivioPerStampa) Then
             Dim Archivio(QuantiEserciziCompletati + 100, 2) As String
@@ -500,7 +500,7 @@ Public Class FormEs02
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Tempo += 1
     End Sub
-    Private Sub FormEs01_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FormEs02_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         TimerAvvio.Start()
     End Sub
     ''' <summary>
