@@ -10,11 +10,10 @@ Module ModuloProblemi1
     '''''''''''''''''''''''''''''''''''''''''''''''''''''
     '''   converte la stringa numerica in cifre nel corrispondente numero in lettere - Non grafico
     Private Function NumLett(ByVal NumTmp As Integer) As String
-        ' Returns the Italian words for NumTmp. The format is passed as the raw value 1 cast to
-        ' the library's enum, and every problem text depends on it, so changing it changes the
-        ' wording everywhere. Callers here only pass values from 1 to 10, because every generator
-        ' keeps both quantities and their sum within ten.
-        Return LibreriaMatematica.ConvertiDaCifreInLettere.NumeroInLettere(NumTmp, CType(1, LibreriaMatematica.ConvertiDaCifreInLettere.EnumFormatoNumeroInLettere))
+        ' Returns the Italian words for NumTmp. Every problem text depends on the format
+        ' SoloNumero, so changing it changes the wording everywhere. Callers here only pass values
+        ' from 1 to 10, because every generator keeps both quantities and their sum within ten.
+        Return LibreriaMatematica.ConvertiDaCifreInLettere.NumeroInLettere(NumTmp, LibreriaMatematica.ConvertiDaCifreInLettere.EnumFormatoNumeroInLettere.SoloNumero)
     End Function
 #End Region
 
