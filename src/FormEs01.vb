@@ -156,11 +156,11 @@ Public Class FormEs01
             If SePdf Then clsOO_Testo.CreaDocumentoNascosto() Else clsOO_Testo.CreaNuovoDocumento()
 
             clsOO_Testo.InserisciData()
-            Dim Temp As String = "In aula"
+            Dim Titolo As String = "In aula"
             If My.Settings.MinuscoloMaiuscoloCorsivo = 1 Then
-                clsOO_Testo.InserisciTitolo(Temp.ToUpper)
+                clsOO_Testo.InserisciTitolo(Titolo.ToUpper)
             Else
-                clsOO_Testo.InserisciTitolo(Temp)
+                clsOO_Testo.InserisciTitolo(Titolo)
             End If
 
             Dim stringa As String = "Esatti: " & CtrlEsattiErratiOrizzontale1.QuantiEsatti.ToString() & "    Errati: " & CtrlEsattiErratiOrizzontale1.QuantiErrati.ToString
